@@ -71,7 +71,6 @@ Module modCommon
     Public Function Execute_QueryNpgSQL(ByVal strSQL As String, ByVal intMode As Integer) As Integer
         Try
             If NpgsqlDataRdr IsNot Nothing Then NpgsqlDataRdr.Close()
-            NpgsqlDataRdr = Nothing
 
             NpgsqlCmd.Connection = NpgsqlConn
             NpgsqlCmd.CommandText = strSQL
@@ -194,23 +193,11 @@ Module modCommon
     ''' double quotes. Returns 0; -1 when the file can't be written.
     ''' </summary>
     Public Function DGV2CSV(ByVal dgv As DataGridView, ByVal strPath As String) As Integer
-        Dim strLine As String
-        Dim I As Integer
-
         Try
             Using swCSV As New System.IO.StreamWriter(strPath, False, System.Text.Encoding.GetEncoding(932))
-                strLine = ""
-                For I = 0 To dgv.Columns.Count - 1
-                    strLine &= If(I > 0, ",", "") & CSV_Item(dgv.Columns(I).HeaderText)
-                Next
-                swCSV.WriteLine(strLine)
-
+                swCSV.WriteLine(CSV_Line(dgv.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText)))
                 For Each dgvRow As DataGridViewRow In dgv.Rows
-                    strLine = ""
-                    For I = 0 To dgv.Columns.Count - 1
-                        strLine &= If(I > 0, ",", "") & CSV_Item(Convert.ToString(dgvRow.Cells(I).Value))
-                    Next
-                    swCSV.WriteLine(strLine)
+                    swCSV.WriteLine(CSV_Line(dgvRow.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value))))
                 Next
             End Using
             DGV2CSV = 0
@@ -219,8 +206,9 @@ Module modCommon
         End Try
     End Function
 
-    Private Function CSV_Item(ByVal strValue As String) As String
-        CSV_Item = """" & strValue.Replace("""", """""") & """"
+    ' One CSV line: each value in double quotes (inner quotes doubled), comma-separated.
+    Private Function CSV_Line(ByVal strValues As IEnumerable(Of String)) As String
+        CSV_Line = String.Join(",", strValues.Select(Function(v) """" & v.Replace("""", """""") & """"))
     End Function
 
     ''' <summary>
