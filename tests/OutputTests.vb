@@ -1,8 +1,7 @@
 Public Class OutputTests
     Private Function SearchMonth(ByVal frmStart As frmMain) As String()
         StartMain(frmStart)
-        frmStart.txtNDay1.Value = #11/1/2026#
-        frmStart.txtNDay2.Value = #11/30/2026#
+        SetAdmission(frmStart, "", "")
         Return Search(frmStart)
     End Function
 

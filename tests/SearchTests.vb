@@ -1,11 +1,4 @@
 Public Class SearchTests
-    Private Sub SetAdmission(ByVal frmStart As frmMain, ByVal strWeekday As String, ByVal strKa As String)
-        frmStart.txtNDay1.Value = #11/1/2026#
-        frmStart.txtNDay2.Value = #11/30/2026#
-        frmStart.cmbNDay.Text = strWeekday
-        frmStart.cmbKa.Text = strKa
-    End Sub
-
     <Fact>
     Public Sub Search_InpatientsOfMonth_AreCappedAtFifteenForTrial()
         Using frmStart As New frmMain

@@ -57,6 +57,16 @@ Module TestHelper
     End Function
 
     ''' <summary>
+    ''' Sets the admission dates to the stand-in's sample month, with a weekday and a department.
+    ''' </summary>
+    Public Sub SetAdmission(ByVal frmStart As frmMain, ByVal strWeekday As String, ByVal strKa As String)
+        frmStart.txtNDay1.Value = #11/1/2026#
+        frmStart.txtNDay2.Value = #11/30/2026#
+        frmStart.cmbNDay.Text = strWeekday
+        frmStart.cmbKa.Text = strKa
+    End Sub
+
+    ''' <summary>
     ''' Presses 検索 and returns the 患者番号 of each row of the grid.
     ''' </summary>
     Public Function Search(ByVal frmStart As frmMain) As String()
