@@ -182,7 +182,8 @@ Public Class frmMain
             intRtn = Set_Ka_Data()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, _
+                            "エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 

@@ -66,7 +66,8 @@ Module modCommon
     ''' <summary>
     ''' Runs strSQL on NpgsqlConn and sets NpgsqlDataRdr to its reader (intMode 1, the only mode
     ''' the callers use). The reader of the query before is closed first, since one connection
-    ''' carries them all. Returns 0; -1 on failure, with NpgsqlDataRdr left Nothing.
+    ''' carries them all. Returns 0; -1 on failure, shown in a message, with NpgsqlDataRdr left
+    ''' Nothing.
     ''' </summary>
     Public Function Execute_QueryNpgSQL(ByVal strSQL As String, ByVal intMode As Integer) As Integer
         Try
@@ -79,6 +80,7 @@ Module modCommon
         Catch ex As Exception
             NpgsqlDataRdr = Nothing
             Execute_QueryNpgSQL = -1
+            MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Function
 

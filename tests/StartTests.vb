@@ -14,6 +14,16 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Start_WhenOrcaRefusesTheLogin_ShowsTheErrorAndSearchShowsItToo()
+        System.IO.File.WriteAllLines(System.IO.Path.Combine(Get_AppPath2(), ORCA_SETTING_FILE), {"127.0.0.1", "5432", "orca", "orca", "wrong"})
+
+        Using frmStart As New frmMain
+            Assert.Equal({"エラー"}, RunDialogs(Sub() frmStart.Show(), Sub(f) DirectCast(f, frmKaniPass).cmdTrial.PerformClick()))
+            Assert.Equal({"エラー"}, RunDialogs(Sub() frmStart.cmdSearch.PerformClick()))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Settings_SaveIsReadBackAndCancelChangesNothing()
         Using frmSetting As New frmORCASetting2
             RunDialogs(Sub() frmSetting.ShowDialog(), AddressOf SaveStandInSettings)
