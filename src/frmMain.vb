@@ -22,6 +22,8 @@ Public Class frmMain
             If MessageBox.Show("同一名のファイルがあります。削除後に実施しますか？", "削除確認", _
                                MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 System.IO.File.Delete(strFullPath)
+            Else
+                Exit Sub
             End If
         End If
 

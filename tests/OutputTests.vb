@@ -21,6 +21,27 @@ Public Class OutputTests
     End Sub
 
     <Fact>
+    Public Sub Csv_OntoAnExistingFile_AnsweredNo_LeavesTheFile()
+        Dim strPath As String = ""
+
+        Using frmStart As New frmMain
+            SearchMonth(frmStart)
+            ' In the save dialog, the suggested name is made to exist and Mono's own overwrite
+            ' question is turned off, as if answered OK; the program's 削除確認 is then closed unanswered.
+            Assert.Equal({"削除確認"}, RunDialogs(Sub() frmStart.cmdOut.PerformClick(), _
+                Sub(f)
+                    Dim dlgSave As SaveFileDialog = f.GetType.GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                    strPath = System.IO.Path.Combine(Get_AppPath2(), dlgSave.FileName)
+                    System.IO.File.WriteAllText(strPath, "old")
+                    dlgSave.OverwritePrompt = False
+                    f.AcceptButton.PerformClick()
+                End Sub))
+        End Using
+        Assert.Equal("old", System.IO.File.ReadAllText(strPath))
+        System.IO.File.Delete(strPath)
+    End Sub
+
+    <Fact>
     Public Sub DGV2CSV_WritesHeaderAndRowsInShiftJis()
         Dim strPath As String = System.IO.Path.GetTempFileName()
         Dim strLine() As String
