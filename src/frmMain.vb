@@ -214,7 +214,7 @@ Public Class frmMain
     End Sub
 
     Private Function Set_Data(ByVal strWSQL As String) As Integer
-        Dim I As Integer, J As Integer, iI As Integer, W_INT As Integer
+        Dim I As Integer, W_INT As Integer
         Dim strWork As String
         Dim intRtn As Integer
 
@@ -243,7 +243,7 @@ Public Class frmMain
             If NpgsqlDataRdr IsNot Nothing AndAlso NpgsqlDataRdr.HasRows Then
                 ' W_INT starts at -1, so after each Rows.Add it holds the index of the row just
                 ' added.
-                W_INT = -1 : J = 0
+                W_INT = -1
                 With dgvData
                     Do Until NpgsqlDataRdr.Read = False
                         W_INT += 1
@@ -292,7 +292,6 @@ Public Class frmMain
     Private Function Set_Grid() As Integer
         Dim intRtn As Integer = -1
         Dim intCnt As Integer
-        Dim strOut As String = ""
 
         Try
             Cursor.Current = Cursors.WaitCursor
@@ -372,7 +371,6 @@ Public Class frmMain
     ''' less, the existing items are kept.
     ''' </summary>
     Private Function Set_Ka_Data() As Integer
-        Dim intRtn As Integer
         Dim I As Integer
 
         Try
