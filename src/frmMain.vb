@@ -214,7 +214,7 @@ Public Class frmMain
     End Sub
 
     Private Function Set_Data(ByVal strWSQL As String) As Integer
-        Dim I As Integer, W_INT As Integer
+        Dim I As Integer, intRow As Integer
         Dim strWork As String
         Dim intRtn As Integer
 
@@ -241,36 +241,36 @@ Public Class frmMain
             ' NpgsqlDataRdr is set by Execute_QueryNpgSQL. With no reader or no rows, the grid
             ' stays cleared.
             If NpgsqlDataRdr IsNot Nothing AndAlso NpgsqlDataRdr.HasRows Then
-                ' W_INT starts at -1, so after each Rows.Add it holds the index of the row just
+                ' intRow starts at -1, so after each Rows.Add it holds the index of the row just
                 ' added.
-                W_INT = -1
+                intRow = -1
                 With dgvData
                     Do Until NpgsqlDataRdr.Read = False
-                        W_INT += 1
+                        intRow += 1
                         ' DataGrid セット
                         .Rows.Add()
 
-                        .Rows(W_INT).Cells(0).Value = NpgsqlDataRdr.Item("ptnum").ToString.Trim
-                        .Rows(W_INT).Cells(1).Value = NpgsqlDataRdr.Item("name").ToString.Trim
-                        .Rows(W_INT).Cells(2).Value = NpgsqlDataRdr.Item("kananame").ToString.Trim
+                        .Rows(intRow).Cells(0).Value = NpgsqlDataRdr.Item("ptnum").ToString.Trim
+                        .Rows(intRow).Cells(1).Value = NpgsqlDataRdr.Item("name").ToString.Trim
+                        .Rows(intRow).Cells(2).Value = NpgsqlDataRdr.Item("kananame").ToString.Trim
                         strWork = "男"
                         ' Only sex code "2" shows as female; any other value shows as male.
                         If NpgsqlDataRdr.Item("sex").ToString.Trim = "2" Then
                             strWork = "女"
                         End If
-                        .Rows(W_INT).Cells(3).Value = strWork
-                        .Rows(W_INT).Cells(4).Value = Convert_ORCADate_Wareki2(NpgsqlDataRdr.Item("birthday").ToString.Trim)
+                        .Rows(intRow).Cells(3).Value = strWork
+                        .Rows(intRow).Cells(4).Value = Convert_ORCADate_Wareki2(NpgsqlDataRdr.Item("birthday").ToString.Trim)
 
                         strWork = NpgsqlDataRdr.Item("nyuinka").ToString.Trim
-                        .Rows(W_INT).Cells(5).Value = ORCA_Get_KaName(strWork)
+                        .Rows(intRow).Cells(5).Value = ORCA_Get_KaName(strWork)
 
-                        .Rows(W_INT).Cells(6).Value = Convert_ORCADate(NpgsqlDataRdr.Item("nyuinymd").ToString.Trim)
-                        .Rows(W_INT).Cells(7).Value = Convert_ORCADate(NpgsqlDataRdr.Item("taiinymd").ToString.Trim)
+                        .Rows(intRow).Cells(6).Value = Convert_ORCADate(NpgsqlDataRdr.Item("nyuinymd").ToString.Trim)
+                        .Rows(intRow).Cells(7).Value = Convert_ORCADate(NpgsqlDataRdr.Item("taiinymd").ToString.Trim)
 
                         strWork = Convert_Yobi(NpgsqlDataRdr.Item("nyoubi").ToString.Trim)
-                        .Rows(W_INT).Cells(8).Value = strWork
+                        .Rows(intRow).Cells(8).Value = strWork
                         strWork = Convert_Yobi(NpgsqlDataRdr.Item("tyoubi").ToString.Trim)
-                        .Rows(W_INT).Cells(9).Value = strWork
+                        .Rows(intRow).Cells(9).Value = strWork
 
                         ' This lets the window repaint while a long result set is being loaded.
                         System.Windows.Forms.Application.DoEvents()
