@@ -173,10 +173,10 @@ Public Class frmMain
             NpgsqlConn.Open()
 
             ' All four pickers start at today, so the first search covers a single day.
-            txtNDay1.Value = Date.Today.ToString("yyyy/MM/dd")
-            txtNDay2.Value = Date.Today.ToString("yyyy/MM/dd")
-            txtTDay1.Value = Date.Today.ToString("yyyy/MM/dd")
-            txtTDay2.Value = Date.Today.ToString("yyyy/MM/dd")
+            txtNDay1.Value = Date.Today
+            txtNDay2.Value = Date.Today
+            txtTDay1.Value = Date.Today
+            txtTDay2.Value = Date.Today
 
             ' The columns must exist before Set_Data writes Cells(0) to Cells(9).
             intRtn = Set_Grid()
