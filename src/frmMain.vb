@@ -261,16 +261,13 @@ Public Class frmMain
                         .Rows(intRow).Cells(3).Value = strWork
                         .Rows(intRow).Cells(4).Value = Convert_ORCADate_Wareki2(NpgsqlDataRdr.Item("birthday").ToString.Trim)
 
-                        strWork = NpgsqlDataRdr.Item("nyuinka").ToString.Trim
-                        .Rows(intRow).Cells(5).Value = ORCA_Get_KaName(strWork)
+                        .Rows(intRow).Cells(5).Value = ORCA_Get_KaName(NpgsqlDataRdr.Item("nyuinka").ToString.Trim)
 
                         .Rows(intRow).Cells(6).Value = Convert_ORCADate(NpgsqlDataRdr.Item("nyuinymd").ToString.Trim)
                         .Rows(intRow).Cells(7).Value = Convert_ORCADate(NpgsqlDataRdr.Item("taiinymd").ToString.Trim)
 
-                        strWork = Convert_Yobi(NpgsqlDataRdr.Item("nyoubi").ToString.Trim)
-                        .Rows(intRow).Cells(8).Value = strWork
-                        strWork = Convert_Yobi(NpgsqlDataRdr.Item("tyoubi").ToString.Trim)
-                        .Rows(intRow).Cells(9).Value = strWork
+                        .Rows(intRow).Cells(8).Value = Convert_Yobi(NpgsqlDataRdr.Item("nyoubi").ToString.Trim)
+                        .Rows(intRow).Cells(9).Value = Convert_Yobi(NpgsqlDataRdr.Item("tyoubi").ToString.Trim)
 
                         ' This lets the window repaint while a long result set is being loaded.
                         System.Windows.Forms.Application.DoEvents()
